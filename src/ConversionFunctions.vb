@@ -24,7 +24,7 @@ Module ConversionFunctions
 
         ' The .bak is only restored when the source is not the output path, or the converted file
         ' would be replaced.
-        If bChangeLight = True AndAlso strFile <> strEndDir + "\" + strNewName Then CleanUp(strFile)
+        If bChangeLight = True AndAlso strFile <> strEndDir + IO.Path.DirectorySeparatorChar + strNewName Then CleanUp(strFile)
     End Sub
 
     Private Function MakeConvertString(ByVal strFile As String, ByVal strEndDir As String, ByVal strNewName As String, ByVal strKeys As String, ByVal strKeyName As String) As String
@@ -38,11 +38,11 @@ Module ConversionFunctions
 
         ' Keys left as Nothing or "" skip the -a switch. The trailing space keeps it apart from
         ' -w.
-        If bKeyframes = True AndAlso strKeys <> Nothing Then strKeyCommand = "-a " + Chr(34) + strKeys + Chr(34) + " " + Chr(34) + strEndDir + "\" + strKeyName + Chr(34) + " "
+        If bKeyframes = True AndAlso strKeys <> Nothing Then strKeyCommand = "-a " + Chr(34) + strKeys + Chr(34) + " " + Chr(34) + strEndDir + IO.Path.DirectorySeparatorChar + strKeyName + Chr(34) + " "
 
         strWriteCommand = "-w " + Chr(34) + strEndDir + Chr(34) 'Add writenif convvee-it directive
 
-        strConvert = (Chr(34) + strFile + Chr(34) + " " + Chr(34) + strEndDir + "\" + strNewName + Chr(34) + " " + strKeyCommand + strWriteCommand)
+        strConvert = (Chr(34) + strFile + Chr(34) + " " + Chr(34) + strEndDir + IO.Path.DirectorySeparatorChar + strNewName + Chr(34) + " " + strKeyCommand + strWriteCommand)
         Return strConvert
     End Function
 
@@ -51,7 +51,7 @@ Module ConversionFunctions
     End Function
 
     Private Function ChangeLight(ByVal strPathNFile As String)
-        Dim strCommand As String = (Chr(34) + strHome + "\changelighting.exe" + Chr(34))
+        Dim strCommand As String = (strHome + "\changelighting.exe")
         Process.Start(strCommand, Chr(34) + strPathNFile + Chr(34))
     End Function
 
