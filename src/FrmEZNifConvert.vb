@@ -85,12 +85,11 @@ Public Class FrmEZNifConvert
                 Dim stream As System.IO.Stream = .OpenFile()
                 If (stream IsNot Nothing) Then
                     strNifStart = .FileName
-                    ' The open dialog leaves the current directory at the folder of the chosen
-                    ' file, so this records the mesh's folder.
-                    strStartDirectory = Directory.GetCurrentDirectory()
+                    ' This records the mesh's folder, taken from the chosen file's own name.
+                    strStartDirectory = Path.GetDirectoryName(strNifStart)
                     ' This strips the folder to leave the bare file name, e.g. "C:\mods\sword.nif"
-                    ' with current directory "C:\mods" gives "sword.nif".
-                    strEndName = strNifStart.Replace(Directory.GetCurrentDirectory() & "\", "")
+                    ' in folder "C:\mods" gives "sword.nif".
+                    strEndName = strNifStart.Replace(strStartDirectory & Path.DirectorySeparatorChar, "")
                     strEndDirectory = strStartDirectory
                     txtNifStart.Enabled = True
                     txtNifStart.Text = .FileName()
@@ -111,9 +110,8 @@ Public Class FrmEZNifConvert
                 Dim stream As System.IO.Stream = .OpenFile()
                 If (stream IsNot Nothing) Then
                     strKeyframes = .FileName
-                    ' The current directory is now the keyframe file's folder, so only a file from
-                    ' that folder loses its path.
-                    strKeyName = strKeyframes.Replace(Directory.GetCurrentDirectory() & "\", "")
+                    ' The keyframe file loses the path of its own folder, leaving its bare name.
+                    strKeyName = strKeyframes.Replace(Path.GetDirectoryName(strKeyframes) & Path.DirectorySeparatorChar, "")
                     chkKeyframes.Checked = True
                     txtKeyframes.Enabled = True
                     txtKeyframes.Text = .FileName()

@@ -94,11 +94,11 @@ Partial Class FrmFolderConvert
                         ReDim Preserve strStartKeys(iArrayCount)
                         ' A keyframe file is looked up per subfolder, so every nif in that folder
                         ' gets the same keyframes.kf, or Nothing if there is none.
-                        Dim bKeyFound As Boolean = IO.File.Exists(SubDirList(SubDirNum).FullName + "\" + "keyframes.kf")
+                        Dim bKeyFound As Boolean = IO.File.Exists(SubDirList(SubDirNum).FullName + IO.Path.DirectorySeparatorChar + "keyframes.kf")
                         If bKeyFound = False Then
                             strStartKeys(iArrayCount) = Nothing
                         ElseIf bKeyFound = bKeysExist Then
-                            strStartKeys(iArrayCount) = SubDirList(SubDirNum).FullName + "\" + "keyframes.kf"
+                            strStartKeys(iArrayCount) = SubDirList(SubDirNum).FullName + IO.Path.DirectorySeparatorChar + "keyframes.kf"
                         End If
                     End If
 
@@ -108,7 +108,7 @@ Partial Class FrmFolderConvert
                     ' root.
                     strEndSubFolder(iArrayCount) = SubDirList(SubDirNum).FullName.Replace(strBasePath, "")
                     ' Keeps only the file name, e.g. "C:\mods\armor\helm.nif" gives "helm.nif".
-                    strEndSubFolderNifName(iArrayCount) = (FileList(FileNum).FullName.Replace(SubDirList(SubDirNum).FullName + "\", ""))
+                    strEndSubFolderNifName(iArrayCount) = (FileList(FileNum).FullName.Replace(SubDirList(SubDirNum).FullName + IO.Path.DirectorySeparatorChar, ""))
                 End If
             Next
 

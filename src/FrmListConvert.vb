@@ -52,7 +52,7 @@ Partial Public Class FrmListConvert
                 Dim sFile As Stream = .OpenFile()
                 If Not (sFile Is Nothing) Then
                     lbxStart.Items.Add(.FileName)
-                    lbxDirectory.Items.Add(Directory.GetCurrentDirectory())
+                    lbxDirectory.Items.Add(Path.GetDirectoryName(.FileName))
                     With fbdEnd
                         ' Repeats the folder dialog until OK, so every added mesh gets an output
                         ' folder and the three lists stay the same length.
@@ -105,7 +105,7 @@ Partial Public Class FrmListConvert
             ' Strips the source folder to leave the file name, e.g. "C:\m\a.nif" with "C:\m" gives
             ' "a.nif". If the folder isn't in the path, the full path is kept.
             strEndNifName(i) = _
-                strStartNif(i).Replace(GetListValue(lbxDirectory.Items(i)) & "\", "")
+                strStartNif(i).Replace(GetListValue(lbxDirectory.Items(i)) & Path.DirectorySeparatorChar, "")
         Next
         ReDim strStartKeys(lbxStart.Items.Count - 1)
         Select Case chkKeys.Checked 'find which start kf file to use if at all
@@ -117,9 +117,9 @@ Partial Public Class FrmListConvert
             For i = 0 To strStartKeys.GetUpperBound(0)
                 ' Only a file named keyframes.kf in the mesh's own folder is used; otherwise the
                 ' entry stays Nothing.
-                Select Case File.Exists(strStartDir(i) & "\keyframes.kf")
+                Select Case File.Exists(strStartDir(i) & Path.DirectorySeparatorChar & "keyframes.kf")
                 Case True
-                    strStartKeys(i) = strStartDir(i) & "\keyframes.kf"
+                    strStartKeys(i) = strStartDir(i) & Path.DirectorySeparatorChar & "keyframes.kf"
                 Case False
                     strStartKeys(i) = Nothing
                 End Select

@@ -1,14 +1,16 @@
 Imports System.IO
 
 ''' <summary>
-''' The program's start, its Tools menus and its About box, driven through the forms' own menu items.
+''' Starts the program as it starts from its folder, where the stand-in tools lie, and hides its
+''' windows after each test.
 ''' </summary>
-<TestFixture, Apartment(Threading.ApartmentState.STA)>
-Public Class FormsTests
-    Private main As EZNifConvert.FrmEZNifConvert
+<Apartment(Threading.ApartmentState.STA)>
+Public MustInherit Class ProgramTests
+    Protected main As EZNifConvert.FrmEZNifConvert
 
     <SetUp>
     Public Sub StartProgram()
+        Directory.SetCurrentDirectory(TestContext.CurrentContext.TestDirectory)
         main = New EZNifConvert.FrmEZNifConvert
         main.Show()
     End Sub
@@ -19,6 +21,14 @@ Public Class FormsTests
             frm.Hide()
         Next
     End Sub
+End Class
+
+''' <summary>
+''' The program's start, its Tools menus and its About box, driven through the forms' own menu items.
+''' </summary>
+<TestFixture>
+Public Class FormsTests
+    Inherits ProgramTests
 
     <Test>
     Public Sub LoadCreatesTheOtherWindowsAndRecordsTheStartFolder()
