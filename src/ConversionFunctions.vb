@@ -11,20 +11,14 @@ Module ConversionFunctions
         Dim strCommandLine As String = MakeConvertString(strFile, strEndDir, strNewName, strKeys, strKeyName)
 
         ' ChangeLight edits the source file in place, so it must run before the converter reads
-        ' that file.
+        ' that file. Each tool is waited for until it exits.
         If bChangeLight = True Then ChangeLight(strFile)
-
-        ' Process.Start returns without waiting for the tool to exit, so this pause gives it time
-        ' to finish first.
-        Thread.Sleep(3000)
 
         ConvertNif(strCommandLine)
 
-        Thread.Sleep(3000)
-
         ' The .bak is only restored when the source is not the output path, or the converted file
         ' would be replaced.
-        If bChangeLight = True AndAlso strFile <> strEndDir + IO.Path.DirectorySeparatorChar + strNewName Then CleanUp(strFile)
+        If bChangeLight = True AndAlso strFile <> strEndDir + IO.Path.DirectorySeparatorChar + NewNameCheck(strNewName) Then CleanUp(strFile)
     End Sub
 
     Private Function MakeConvertString(ByVal strFile As String, ByVal strEndDir As String, ByVal strNewName As String, ByVal strKeys As String, ByVal strKeyName As String) As String
@@ -47,12 +41,16 @@ Module ConversionFunctions
     End Function
 
     Private Function ConvertNif(ByVal strConversionString)
-        Process.Start(strHome + "\nifconvert.exe", strConversionString)
+        Using procNif As Process = Process.Start(strHome + "\nifconvert.exe", strConversionString)
+            procNif.WaitForExit()
+        End Using
     End Function
 
     Private Function ChangeLight(ByVal strPathNFile As String)
         Dim strCommand As String = (strHome + "\changelighting.exe")
-        Process.Start(strCommand, Chr(34) + strPathNFile + Chr(34))
+        Using procLight As Process = Process.Start(strCommand, Chr(34) + strPathNFile + Chr(34))
+            procLight.WaitForExit()
+        End Using
     End Function
 
     Private Function CleanUp(ByVal strPathNFile As String)

@@ -143,11 +143,15 @@ Public Class FrmEZNifConvert
         If chkNewFolder.Checked = True Then
             strEndDirectory = txtNewFolder.Text
         End If
-        ' A checked but empty name keeps the original mesh file name.
+        ' An unchecked or empty name keeps the original mesh file name.
+        strNewName = strEndName
         If chkNewName.Checked = True AndAlso txtNewName.Text <> Nothing Then
-            strEndName = txtNewName.Text
+            strNewName = txtNewName.Text
         End If
-        ConvertIt(strNifStart, strEndDirectory, strEndName, strKeyframes, strKeyName)
+        ' The other windows share these settings, so this window's boxes are read again here.
+        bChangeLight = chkLight.Checked
+        bKeyframes = chkKeyframes.Checked
+        ConvertIt(strNifStart, strEndDirectory, strNewName, strKeyframes, strKeyName)
     End Sub
     Private Sub FrmEZNifConvert_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' This is read at load, before any file dialog can move the current directory away from

@@ -104,9 +104,9 @@ Partial Class FrmFolderConvert
 
                     strStartSubFolderNif(iArrayCount) = FileList(FileNum).FullName
                     ' Leaves the subfolder path relative to the start folder, e.g. "C:\mods\armor"
-                    ' with base "C:\mods" gives "\armor", which is later appended to the output
-                    ' root.
-                    strEndSubFolder(iArrayCount) = SubDirList(SubDirNum).FullName.Replace(strBasePath, "")
+                    ' with base "C:\mods" (or a root such as "C:\") gives "\armor", which is later
+                    ' appended to the output root.
+                    strEndSubFolder(iArrayCount) = IO.Path.DirectorySeparatorChar + SubDirList(SubDirNum).Name
                     ' Keeps only the file name, e.g. "C:\mods\armor\helm.nif" gives "helm.nif".
                     strEndSubFolderNifName(iArrayCount) = (FileList(FileNum).FullName.Replace(SubDirList(SubDirNum).FullName + IO.Path.DirectorySeparatorChar, ""))
                 End If
@@ -120,6 +120,12 @@ Partial Class FrmFolderConvert
         ' The arrays are rebuilt on every Convert click, so the lists match the folder contents at
         ' that moment.
         If strStartDir <> Nothing Then CreateArrays(strStartDir)
+        ' With the box unchecked, output goes into the start folder chosen now.
+        If chkNewFolder.Checked = False Then strEndDir = strStartDir
+        ' The other windows share these settings, so this window's boxes are read again here.
+        bChangeLight = chkLight.Checked
+        bKeyframes = chkKeys.Checked
+        bNewName = False
 
         If IO.Directory.Exists(strEndDir) = False Then
             MsgBox("Choose a valid new base directory!", 0, "Select A Directory")

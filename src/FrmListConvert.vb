@@ -145,6 +145,10 @@ Partial Public Class FrmListConvert
         ' Rebuilt on every click so the arrays match the lists. An empty list gives empty arrays
         ' and no conversions.
         CreateArrays()
+        ' The other windows share these settings, so this window's boxes are read again here.
+        bChangeLight = chkLight.Checked
+        bKeyframes = chkKeys.Checked
+        bNewName = False
 
         For i = 0 To strStartNif.GetUpperBound(0)
             ConvertIt(strStartNif(i), strEndFolder(i), strEndNifName(i), strStartKeys(i), "keyframes.kf") 'convert list

@@ -42,6 +42,27 @@ Public Class ConversionTests
     End Sub
 
     <Test>
+    Public Sub NewNameWithoutNifOntoTheSourceKeepsTheEdit()
+        EZNifConvert.ConversionFunctions.bNewName = True
+        EZNifConvert.ConversionFunctions.ConvertIt(strMesh, strDir, "sword", Nothing, Nothing)
+        Assert.That(File.ReadAllText(strMesh), Does.Contain(strEdit))
+    End Sub
+
+    <Test>
+    Public Sub ASlowLightingToolIsWaitedForBeforeTheConverterReads()
+        Dim strTools As String = Path.Combine(strDir, "tools")
+        Dim strSlow As String = Path.Combine(strTools, "changelighting.exe")
+        Directory.CreateDirectory(strTools)
+        File.Copy(Path.Combine(EZNifConvert.ConversionFunctions.strHome, "nifconvert.exe"), Path.Combine(strTools, "nifconvert.exe"))
+        File.WriteAllText(strSlow, "#!/bin/sh" + vbLf + "sleep 4" + vbLf + "exec mono '" + Path.Combine(EZNifConvert.ConversionFunctions.strHome, "changelighting.exe") + "' ""$1""" + vbLf)
+        Process.Start("chmod", "+x '" + strSlow + "'").WaitForExit()
+        EZNifConvert.ConversionFunctions.strHome = strTools
+        EZNifConvert.ConversionFunctions.ConvertIt(strMesh, strOut, "sword.nif", Nothing, Nothing)
+        Assert.That(File.ReadAllText(Path.Combine(strOut, "sword.nif")), Does.Contain(strEdit))
+        Assert.That(File.ReadAllText(strMesh), [Is].EqualTo("mesh"))
+    End Sub
+
+    <Test>
     Public Sub NoLightingLeavesNoBakAndNoEdit()
         EZNifConvert.ConversionFunctions.bChangeLight = False
         EZNifConvert.ConversionFunctions.ConvertIt(strMesh, strOut, "sword.nif", Nothing, Nothing)

@@ -50,6 +50,9 @@ Public Class ConvertWindowsTests
         main.cmdConvert.PerformClick()
         Assert.That(File.ReadAllText(Path.Combine(strOut, "big_sword.nif")), Does.StartWith(File.ReadAllText(strMesh)))
         Assert.That(File.Exists(Path.Combine(strOut, "swing.kf")), [Is].True)
+        main.chkNewName.Checked = False
+        main.cmdConvert.PerformClick()
+        Assert.That(File.Exists(Path.Combine(strOut, "sword.nif")), [Is].True)
     End Sub
 
     <Test>
@@ -58,16 +61,32 @@ Public Class ConvertWindowsTests
         Dim strStart As String = Path.GetDirectoryName(MakeFile(Path.Combine("start", "root.nif")))
         MakeFile(Path.Combine("start", "armor", "helm.nif"))
         MakeFile(Path.Combine("start", "armor", "keyframes.kf"))
-        MakeFile(Path.Combine("start", "weapons", "axe.nif"))
+        MakeFile(Path.Combine("start", "weapons", "war axe.nif"))
         Dim strBase As String = Path.Combine(strDir, "base")
         Directory.CreateDirectory(strBase)
         Assert.That(folder.NifDetect(Path.Combine(strStart, "weapons")), [Is].False)
         main.mniFolder.PerformClick()
+        ' Settings left in the one-mesh window don't reach this window's Convert!.
+        main.chkLight.Checked = False
+        main.chkNewName.Checked = True
         SetField(folder, "strStartDir", strStart)
         SetField(folder, "strEndDir", strBase)
         folder.cmdConvert.PerformClick()
         Dim strMade = Directory.GetFiles(strBase, "*", SearchOption.AllDirectories).Select(Function(f) f.Substring(strBase.Length + 1))
-        Assert.That(strMade, [Is].EquivalentTo({Path.Combine("armor", "helm.nif"), Path.Combine("armor", "keyframes.kf"), Path.Combine("weapons", "axe.nif")}))
+        Assert.That(strMade, [Is].EquivalentTo({Path.Combine("armor", "helm.nif"), Path.Combine("armor", "keyframes.kf"), Path.Combine("weapons", "war axe.nif")}))
+        Assert.That(File.ReadAllText(Path.Combine(strBase, "armor", "helm.nif")), Does.Contain("lighting brightened"))
+    End Sub
+
+    <Test>
+    Public Sub FolderWithoutANewFolderConvertsIntoTheStartChosenAfterUnticking()
+        Dim folder = DirectCast(EZNifConvert.AllForms.FrmFolderConvert, EZNifConvert.FrmFolderConvert)
+        Dim strHelm As String = MakeFile(Path.Combine("start", "armor", "helm.nif"))
+        main.mniFolder.PerformClick()
+        SetField(folder, "strStartDir", strDir)
+        folder.chkNewFolder.Checked = False
+        SetField(folder, "strStartDir", Path.Combine(strDir, "start"))
+        folder.cmdConvert.PerformClick()
+        Assert.That(File.ReadAllText(strHelm), Does.Contain("lighting brightened"))
     End Sub
 
     <Test>
@@ -80,7 +99,9 @@ Public Class ConvertWindowsTests
             list.lbxEnd.Items.Add(Directory.CreateDirectory(strMesh + "_out").FullName)
         Next
         MakeFile(Path.Combine("a", "keyframes.kf"))
+        main.chkLight.Checked = False
         list.cmdConvert.PerformClick()
+        Assert.That(File.ReadAllText(Path.Combine(strDir, "a", "tree.nif_out", "tree.nif")), Does.Contain("lighting brightened"))
         Assert.That(Directory.GetFiles(Path.Combine(strDir, "a", "tree.nif_out")).Select(Function(f) Path.GetFileName(f)), [Is].EquivalentTo({"tree.nif", "keyframes.kf"}))
         Assert.That(Directory.GetFiles(Path.Combine(strDir, "b", "rock.nif_out")).Select(Function(f) Path.GetFileName(f)), [Is].EquivalentTo({"rock.nif"}))
     End Sub
