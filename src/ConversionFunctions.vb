@@ -1,5 +1,4 @@
 Imports System.IO
-Imports System.Threading
 
 Module ConversionFunctions
     Public bChangeLight, bKeyframes, bNewName As Boolean
