@@ -20,13 +20,11 @@ Public Class FrmEZNifConvert
     End Sub
 
     Private Sub chkNewName_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkNewName.CheckedChanged
-        Const bCheckHere As Boolean = True
         Select Case chkNewName.Checked
-            ' A Boolean False matches 0 here, and True matches bCheckHere.
-            Case 0
+            Case False
                 lblNewName.Visible = False
                 txtNewName.Enabled = False
-            Case bCheckHere
+            Case True
                 lblNewName.Visible = True
                 txtNewName.Enabled = True
                 txtNewName.Focus()
@@ -35,14 +33,13 @@ Public Class FrmEZNifConvert
     End Sub
 
     Private Sub chkKeyframes_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkKeyframes.CheckedChanged
-        Const bCheckHere As Boolean = True
         Select Case chkKeyframes.Checked
-            Case 0
+            Case False
                 lblKeyframes.Visible = False
                 txtKeyframes.Enabled = False
                 cmdBrowseKeyframes.Enabled = False
                 txtKeyframes.Text = Nothing
-            Case bCheckHere
+            Case True
                 lblKeyframes.Visible = True
                 txtKeyframes.Enabled = True
                 cmdBrowseKeyframes.Enabled = True
@@ -52,16 +49,15 @@ Public Class FrmEZNifConvert
     End Sub
 
     Private Sub chkNewFolder_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkNewFolder.CheckedChanged
-        Const bCheckHere As Boolean = True
         Select Case chkNewFolder.Checked
-            Case 0
+            Case False
                 lblNewFolder.Visible = False
                 txtNewFolder.Enabled = False
                 cmdBrowseNewFolder.Enabled = False
                 txtNewFolder.Text = Nothing
                 ' With no new folder, output goes back beside the source mesh.
                 strEndDirectory = strStartDirectory
-            Case bCheckHere
+            Case True
                 lblNewFolder.Visible = True
                 txtNewFolder.Enabled = True
                 cmdBrowseNewFolder.Enabled = True

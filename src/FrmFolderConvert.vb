@@ -21,7 +21,6 @@ Partial Class FrmFolderConvert
     End Sub
 
     Private Sub cmdBrowseStart_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdBrowseStart.Click
-        Const bFoundNif = True
         With fbdStart
             If .ShowDialog = Windows.Forms.DialogResult.OK Then
                 Dim bNifs As Boolean = NifDetect(fbdStart.SelectedPath)
@@ -32,7 +31,7 @@ Partial Class FrmFolderConvert
                     strStartDir = Nothing
                     cmdBrowseStart.Focus()
                     Exit Sub
-                ElseIf bNifs = bFoundNif Then
+                ElseIf bNifs = True Then
                     strStartDir = .SelectedPath
                     txtStartFolder.Enabled = True
                     txtStartFolder.Text = .SelectedPath
@@ -72,7 +71,6 @@ Partial Class FrmFolderConvert
     ''' index.
     ''' </summary>
     Public Sub CreateArrays(ByVal strBasePath As String)
-        Const bKeysExist As Boolean = True
         Dim DirInfo As New IO.DirectoryInfo(strBasePath)
         Dim SubDirList() As IO.DirectoryInfo = DirInfo.GetDirectories
         Dim FileList() As IO.FileInfo
@@ -97,7 +95,7 @@ Partial Class FrmFolderConvert
                         Dim bKeyFound As Boolean = IO.File.Exists(SubDirList(SubDirNum).FullName + IO.Path.DirectorySeparatorChar + "keyframes.kf")
                         If bKeyFound = False Then
                             strStartKeys(iArrayCount) = Nothing
-                        ElseIf bKeyFound = bKeysExist Then
+                        ElseIf bKeyFound = True Then
                             strStartKeys(iArrayCount) = SubDirList(SubDirNum).FullName + IO.Path.DirectorySeparatorChar + "keyframes.kf"
                         End If
                     End If
@@ -171,11 +169,8 @@ Partial Class FrmFolderConvert
     End Sub
 
     Private Sub chkNewFolder_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkNewFolder.CheckedChanged
-        Const bCheckNewFolder As Boolean = True
-        Const bChecked As Boolean = True
-
         Select Case chkNewFolder.Checked
-            Case Not bCheckNewFolder
+            Case False
                 lblEndFolder.Visible = False
                 txtEndFolder.Enabled = False
                 cmdBrowseEnd.Enabled = False
@@ -183,7 +178,7 @@ Partial Class FrmFolderConvert
                 txtEndFolder.Text = Nothing
                 ' With the box unchecked, output goes back into the start folder itself.
                 strEndDir = strStartDir
-            Case bChecked
+            Case True
                 lblEndFolder.Visible = True
                 txtEndFolder.Enabled = True
                 cmdBrowseEnd.Enabled = True
