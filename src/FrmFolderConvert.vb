@@ -131,15 +131,15 @@ Partial Class FrmFolderConvert
             Exit Sub
         End If
 
-        Dim bNifStartFolder As Integer
+        Dim iNifStartFolder As Integer
         If strStartDir = Nothing OrElse NifDetect(strStartDir) = False Then
-            bNifStartFolder = 0
+            iNifStartFolder = 0
         Else
-            bNifStartFolder = 1
+            iNifStartFolder = 1
         End If
 
         ' 0 means no usable start folder; 1 means at least one nif was found.
-        Select Case bNifStartFolder
+        Select Case iNifStartFolder
             Case 0
                 MsgBox("Select a folder with subfolders with meshes first!", 0, "Select a Mesh")
                 cmdBrowseStart.Focus()
