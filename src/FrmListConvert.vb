@@ -1,5 +1,4 @@
 Imports System.IO
-Imports Microsoft.Win32
 Imports System.Data
 Imports System.Diagnostics
 
@@ -131,12 +130,11 @@ Partial Public Class FrmListConvert
     ''' <summary>
     ''' List items may be plain strings or DataRowView rows; for a row, the first column is used.
     ''' </summary>
-    Public Function GetListValue(ByVal sender As Object) As String
-        Dim j As New String("")
-        If sender.GetType Is j.GetType Then
-            Return sender
+    Public Function GetListValue(ByVal item As Object) As String
+        If item.GetType Is GetType(String) Then
+            Return item
         Else
-            Return CType(sender, DataRowView)(0)
+            Return CType(item, DataRowView)(0)
         End If
     End Function
 
