@@ -39,26 +39,26 @@ Module ConversionFunctions
         Return strConvert
     End Function
 
-    Private Function ConvertNif(ByVal strConversionString)
+    Private Sub ConvertNif(ByVal strConversionString As String)
         Using procNif As Process = Process.Start(strHome + "\nifconvert.exe", strConversionString)
             procNif.WaitForExit()
         End Using
-    End Function
+    End Sub
 
-    Private Function ChangeLight(ByVal strPathNFile As String)
+    Private Sub ChangeLight(ByVal strPathNFile As String)
         Dim strCommand As String = (strHome + "\changelighting.exe")
         Using procLight As Process = Process.Start(strCommand, Chr(34) + strPathNFile + Chr(34))
             procLight.WaitForExit()
         End Using
-    End Function
+    End Sub
 
-    Private Function CleanUp(ByVal strPathNFile As String)
+    Private Sub CleanUp(ByVal strPathNFile As String)
         ' Nothing changes unless both the edited file and its .bak exist.
         If File.Exists(strPathNFile) = True AndAlso File.Exists(strPathNFile + ".bak") = True Then
             File.Delete(strPathNFile)
             File.Move(strPathNFile + ".bak", strPathNFile)
         End If
-    End Function
+    End Sub
 #End Region
 
 #Region "New Name Stuff"
