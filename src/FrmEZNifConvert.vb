@@ -147,6 +147,7 @@ Public Class FrmEZNifConvert
         ' The other windows share these settings, so this window's boxes are read again here.
         bChangeLight = chkLight.Checked
         bKeyframes = chkKeyframes.Checked
+        bNewName = chkNewName.Checked
         ConvertIt(strNifStart, strEndDirectory, strNewName, strKeyframes, strKeyName)
     End Sub
     Private Sub FrmEZNifConvert_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load

@@ -47,6 +47,8 @@ Public Class ConvertWindowsTests
         main.txtNewFolder.Text = strOut
         main.chkNewName.Checked = True
         main.txtNewName.Text = "big sword"
+        ' As the folder and list windows' Convert! leave it.
+        EZNifConvert.ConversionFunctions.bNewName = False
         main.cmdConvert.PerformClick()
         Assert.That(File.ReadAllText(Path.Combine(strOut, "big_sword.nif")), Does.StartWith(File.ReadAllText(strMesh)))
         Assert.That(File.Exists(Path.Combine(strOut, "swing.kf")), [Is].True)
